@@ -67,6 +67,14 @@ Public Class JobTests
         Return f
     End Function
 
+    ' Form1 after 打开, 定位oncreat()位置 and 插入启动方法 on the main file.
+    Private Function Inserted() As Form1
+        Dim f = Opened()
+        Click(f.定位)
+        Click(f.Button3)
+        Return f
+    End Function
+
     <Fact>
     Public Sub StartShowsForm1WithItsHint()
         Dim seen As String = Nothing
@@ -122,9 +130,7 @@ Public Class JobTests
     <Fact>
     Public Sub InsertPutsTheCallAfterEveryOnCreateCall()
         Write(Bundle, NoArgs)
-        Dim f = Opened()
-        Click(f.定位)
-        Click(f.Button3)
+        Dim f = Inserted()
         Assert.Equal(File.ReadAllText(main).Replace(vbLf, vbNewLine).Replace(Bundle, Bundle & vbNewLine & vbNewLine & Call_).
             Replace(NoArgs, NoArgs & vbNewLine & vbNewLine & Call_), f.TextBox2.Text)
         Assert.Equal({NoArgs, "替换后", Call_}, f.RichTextBox1.Lines)
@@ -133,21 +139,17 @@ Public Class JobTests
 
     <Fact>
     Public Sub MethodCodeAppendsTheTemplateR()
-        Dim f = Opened()
-        Click(f.定位)
-        Click(f.Button3)
-        Dim inserted = f.TextBox2.Text
+        Dim f = Inserted()
+        Dim before = f.TextBox2.Text
         Click(f.Button2)
-        Assert.Equal(inserted & Template("R"), f.TextBox2.Text)
+        Assert.Equal(before & Template("R"), f.TextBox2.Text)
         Assert.Contains("Lcom/a/Main$7;-><init>(Lcom/a/Main;)V", f.TextBox2.Text)
         Assert.True(f.Button4.Enabled)
     End Sub
 
     <Fact>
     Public Sub SaveWritesTheEditedText()
-        Dim f = Opened()
-        Click(f.定位)
-        Click(f.Button3)
+        Dim f = Inserted()
         Click(f.Button2)
         Click(f.Button4)
         Assert.Equal(f.TextBox2.Text, File.ReadAllText(main))
@@ -156,9 +158,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub CopySavesTheThreeListenersBesideTheMainFile()
-        Dim f = Opened()
-        Click(f.定位)
-        Click(f.Button3)
+        Dim f = Inserted()
         Click(f.Button2)
         Click(f.Button4)
         Click(f.Button5)
