@@ -78,16 +78,20 @@ Public Class Form1
         Try
             Dim objStreamReader1 As New IO.StreamReader(TextBox1.Text)
             Dim strLine1 As String
+            Dim found As Boolean
+            hangshu = 1
             Do While objStreamReader1.EndOfStream = False
                 strLine1 = objStreamReader1.ReadLine()
 
                 ' hangshu starts at 1 and grows only on lines that don't match, so after a match
                 ' it holds that line's 1-based number.
                 If InStr(1, strLine1, "->onCreate(Landroid/os/Bundle;)V") Then
+                    found = True
                     MsgBox("找到了", vbOKOnly, "查找")
                     RichTextBox1.Text = "定位成功" & strLine1
                     Exit Do
                 ElseIf InStr(1, strLine1, "->onCreate()V") Then
+                    found = True
                     MsgBox("找到了", vbOKOnly, "查找")
 
                     RichTextBox1.Text = "定位成功" & strLine1
@@ -103,9 +107,13 @@ Public Class Form1
 
             objStreamReader1.Close()
 
-            Label2.Text = "oncreat()所在行数：" & hangshu
-            定位.Enabled = False
-            Button3.Enabled = True
+            If found Then
+                Label2.Text = "oncreat()所在行数：" & hangshu
+                定位.Enabled = False
+                Button3.Enabled = True
+            Else
+                MsgBox("未找到oncreat（）,可能不支持", vbOKOnly, "未找到")
+            End If
         Catch ex As Exception
             MsgBox("未找到oncreat（）,可能不支持", vbOKOnly, "未找到")
         End Try

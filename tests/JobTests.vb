@@ -128,6 +128,16 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub LocateReportsAFileWithoutOnCreate()
+        Write("")
+        Dim f = Opened()
+        Click(f.定位)
+        Assert.Equal({"未找到|未找到oncreat（）,可能不支持"}, boxes)
+        Assert.Equal("8", f.Label2.Text)
+        Assert.False(f.Button3.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub InsertPutsTheCallAfterEveryOnCreateCall()
         Write(Bundle, NoArgs)
         Dim f = Inserted()
