@@ -206,10 +206,9 @@ Public Class Form1
             ' The saved text is whatever TextBox2 holds now: the edited main file plus the
             ' appended template, including any manual edits.
             System.IO.File.WriteAllText(SaveFileDialog1.FileName, TextBox2.Text)
-
+            Button4.Enabled = False
+            Button5.Enabled = True
         End If
-        Button4.Enabled = False
-        Button5.Enabled = True
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -36,8 +36,9 @@ Public Class JobTests
     End Function
 
     ' Clicks b; every modal box or dialog that opens meanwhile is noted as "caption|message" and
-    ' accepted. A save dialog shown again is the same form, so a form counts as new once it was accepted.
-    Private Sub Click(b As Button)
+    ' accepted, or cancelled when cancel is set. A save dialog shown again is the same form, so a
+    ' form counts as new once it was answered.
+    Private Sub Click(b As Button, Optional cancel As Boolean = False)
         Dim seen As New List(Of Form)
         Using t As New Timer With {.Interval = 100}
             AddHandler t.Tick,
@@ -48,7 +49,7 @@ Public Class JobTests
                             Dim message = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                             boxes.Add(f.Text & "|" & If(message Is Nothing, "", message.GetValue(f)))
                             f.BeginInvoke(New Action(Sub()
-                                                         f.AcceptButton.PerformClick()
+                                                         Call If(cancel, f.CancelButton, f.AcceptButton).PerformClick()
                                                          seen.Remove(f)
                                                      End Sub))
                         End If
@@ -161,6 +162,10 @@ Public Class JobTests
     Public Sub SaveWritesTheEditedText()
         Dim f = Inserted()
         Click(f.Button2)
+        Dim before = File.ReadAllText(main)
+        Click(f.Button4, cancel:=True)
+        Assert.Equal(before, File.ReadAllText(main))
+        Assert.False(f.Button5.Enabled)
         Click(f.Button4)
         Assert.Equal(f.TextBox2.Text, File.ReadAllText(main))
         Assert.True(f.Button5.Enabled)
