@@ -222,13 +222,14 @@ Public Class Form1
         Dim objStreamReader1 As New IO.StreamReader(aname1)
 
         Dim strLine1 As String
+        qq = ""
         Do While objStreamReader1.EndOfStream = False
             strLine1 = objStreamReader1.ReadLine()
             If InStr(1, strLine1, "Lcom/example/dialog/MainActivity") Then
                 strLine1 = strLine1.Replace("Lcom/example/dialog/MainActivity", ee)
             End If
-            ' qq, gg and mm are form-level and only ever appended to. Button5 disables nothing, so
-            ' a second click writes each template twice.
+            ' qq, gg and mm are form-level and emptied before each read, so another click writes
+            ' each template once again.
             qq = qq & strLine1 & vbNewLine
         Loop
         objStreamReader1.Close()
@@ -260,6 +261,7 @@ Public Class Form1
         Dim objStreamReader2 As New IO.StreamReader(aname2)
 
         Dim strLine2 As String
+        gg = ""
         Do While objStreamReader2.EndOfStream = False
             strLine2 = objStreamReader2.ReadLine()
             If InStr(1, strLine2, "Lcom/example/dialog/MainActivity") Then
@@ -284,6 +286,7 @@ Public Class Form1
         Dim objStreamReader3 As New IO.StreamReader(aname3)
 
         Dim strLine3 As String
+        mm = ""
         Do While objStreamReader3.EndOfStream = False
             strLine3 = objStreamReader3.ReadLine()
             If InStr(1, strLine3, "Lcom/example/dialog/MainActivity") Then

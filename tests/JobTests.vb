@@ -177,6 +177,7 @@ Public Class JobTests
         Click(f.Button2)
         Click(f.Button4)
         Click(f.Button5)
+        Click(f.Button5)
         For i = 1 To 3
             Assert.Equal(Template("MainActivity$" & i), File.ReadAllText(Path.Combine(dir, "MainActivity$" & (i + 6) & ".smali")))
         Next
