@@ -128,10 +128,10 @@ Public Class Form1
         Dim zhuti As String
         zhuti = objStreamReader.ReadLine()
 
-        ' Skips the 14-character ".class public " prefix of the first line and drops the trailing
-        ' ";", so ".class public Lcom/a/Main;" gives "Lcom/a/Main". A first line shorter than 15
-        ' characters leaves ee empty, and Remove(-1) then throws.
-        ee = Mid(zhuti, 15)
+        ' Takes the class name after the last space of the first line and drops the trailing ";",
+        ' so ".class public final Lcom/a/Main;" gives "Lcom/a/Main". An empty first line leaves ee
+        ' empty, and Remove(-1) then throws.
+        ee = Mid(zhuti, InStrRev(zhuti, " ") + 1)
         ee = ee.Remove(ee.Length - 1)
         Label3.Text = ee
         TextBox2.Text = ""

@@ -141,6 +141,7 @@ Public Class JobTests
     <Fact>
     Public Sub InsertPutsTheCallAfterEveryOnCreateCall()
         Write(Bundle, NoArgs)
+        File.WriteAllText(main, File.ReadAllText(main).Replace(".class public ", ".class public final "))
         Dim f = Inserted()
         Assert.Equal(File.ReadAllText(main).Replace(vbLf, vbNewLine).Replace(Bundle, Bundle & vbNewLine & vbNewLine & Call_).
             Replace(NoArgs, NoArgs & vbNewLine & vbNewLine & Call_), f.TextBox2.Text)
