@@ -3,11 +3,11 @@ Public Class Form1
     Dim lin As Integer
     Dim bb As String
     Dim yy As String
-    Dim zz As String
-    Dim ee As String
-    Dim qq As String
-    Dim gg As String
-    Dim mm As String
+    Dim dialogMethod As String
+    Dim className As String
+    Dim listener1 As String
+    Dim listener2 As String
+    Dim listener3 As String
 
 
     Dim lujing As String
@@ -59,15 +59,15 @@ Public Class Form1
         Do While objStreamReaderT.EndOfStream = False
             strLineT = objStreamReaderT.ReadLine()
             ' The template refers to its own class as "Lcom/example/dialog/MainActivity". It is
-            ' swapped for ee, so Button3 must run first, which the button enabling enforces.
+            ' swapped for className, so Button3 must run first, which the button enabling enforces.
             If InStr(1, strLineT, "Lcom/example/dialog/MainActivity") Then
-                strLineT = strLineT.Replace("Lcom/example/dialog/MainActivity", ee)
+                strLineT = strLineT.Replace("Lcom/example/dialog/MainActivity", className)
             End If
-            zz = zz & strLineT & vbNewLine
+            dialogMethod = dialogMethod & strLineT & vbNewLine
         Loop
 
         objStreamReaderT.Close()
-        TextBox2.Text = TextBox2.Text & zz
+        TextBox2.Text = TextBox2.Text & dialogMethod
 
         Button2.Enabled = False
         Button4.Enabled = True
@@ -129,11 +129,11 @@ Public Class Form1
         zhuti = objStreamReader.ReadLine()
 
         ' Takes the class name after the last space of the first line and drops the trailing ";",
-        ' so ".class public final Lcom/a/Main;" gives "Lcom/a/Main". An empty first line leaves ee
-        ' empty, and Remove(-1) then throws.
-        ee = Mid(zhuti, InStrRev(zhuti, " ") + 1)
-        ee = ee.Remove(ee.Length - 1)
-        Label3.Text = ee
+        ' so ".class public final Lcom/a/Main;" gives "Lcom/a/Main". An empty first line leaves
+        ' className empty, and Remove(-1) then throws.
+        className = Mid(zhuti, InStrRev(zhuti, " ") + 1)
+        className = className.Remove(className.Length - 1)
+        Label3.Text = className
         TextBox2.Text = ""
         TextBox2.Text = zhuti & vbNewLine
 
@@ -148,7 +148,7 @@ Public Class Form1
             ' Both the Bundle and no-argument onCreate forms get the call inserted. No Exit Do
             ' here, so every matching line in the file is handled.
             If InStr(1, strLine, "->onCreate(Landroid/os/Bundle;)V") Then
-                strLinehou = "    invoke-direct {p0}, " & ee & ";->dialog()V"
+                strLinehou = "    invoke-direct {p0}, " & className & ";->dialog()V"
                 RichTextBox1.Text = strLine & vbNewLine & "替换后" & vbNewLine & strLinehou
                 ' Keeps the onCreate line and places the call to dialog()V after it, with a blank
                 ' line between. Button2 appends that dialog method from the R template.
@@ -156,7 +156,7 @@ Public Class Form1
             End If
 
             If InStr(1, strLine, "->onCreate()V") Then
-                strLinehou = "    invoke-direct {p0}, " & ee & ";->dialog()V"
+                strLinehou = "    invoke-direct {p0}, " & className & ";->dialog()V"
                 RichTextBox1.Text = strLine & vbNewLine & "替换后" & vbNewLine & strLinehou
                 strLine = strLine & vbNewLine & vbNewLine & strLinehou
             End If
@@ -183,15 +183,15 @@ Public Class Form1
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim zz As String
-        zz = TextBox1.Text
+        Dim filePath As String
+        filePath = TextBox1.Text
         Dim znum, path, name As String
         ' znum is the position just after the last "\". For "E:\a\MainActivity.smali", path is
         ' "E:\a\" and name is "MainActivity.smali". With no "\", path is "" and name is the whole
         ' text.
-        znum = InStrRev(zz, "\") + 1
-        path = Mid(zz, 1, zz.Length - Mid(zz, znum).Length)
-        name = Mid(zz, znum)
+        znum = InStrRev(filePath, "\") + 1
+        path = Mid(filePath, 1, filePath.Length - Mid(filePath, znum).Length)
+        name = Mid(filePath, znum)
 
         lujing = path
         nname = name
@@ -199,7 +199,7 @@ Public Class Form1
         Label3.Text = TextBox1.Text
         SaveFileDialog1.Filter = "Smali文件|*.smali"
         SaveFileDialog1.Title = "保存"
-        SaveFileDialog1.FileName = Mid(zz, znum)
+        SaveFileDialog1.FileName = Mid(filePath, znum)
 
 
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -222,15 +222,15 @@ Public Class Form1
         Dim objStreamReader1 As New IO.StreamReader(aname1)
 
         Dim strLine1 As String
-        qq = ""
+        listener1 = ""
         Do While objStreamReader1.EndOfStream = False
             strLine1 = objStreamReader1.ReadLine()
             If InStr(1, strLine1, "Lcom/example/dialog/MainActivity") Then
-                strLine1 = strLine1.Replace("Lcom/example/dialog/MainActivity", ee)
+                strLine1 = strLine1.Replace("Lcom/example/dialog/MainActivity", className)
             End If
-            ' qq, gg and mm are form-level and emptied before each read, so another click writes
-            ' each template once again.
-            qq = qq & strLine1 & vbNewLine
+            ' listener1, listener2 and listener3 are form-level and emptied before each read, so
+            ' another click writes each template once again.
+            listener1 = listener1 & strLine1 & vbNewLine
         Loop
         objStreamReader1.Close()
 
@@ -251,7 +251,7 @@ Public Class Form1
         SaveFileDialog1.Filter = "Smali文件|*.smali"
         SaveFileDialog1.Title = "保存"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            System.IO.File.WriteAllText(SaveFileDialog1.FileName, qq)
+            System.IO.File.WriteAllText(SaveFileDialog1.FileName, listener1)
 
         End If
 
@@ -261,13 +261,13 @@ Public Class Form1
         Dim objStreamReader2 As New IO.StreamReader(aname2)
 
         Dim strLine2 As String
-        gg = ""
+        listener2 = ""
         Do While objStreamReader2.EndOfStream = False
             strLine2 = objStreamReader2.ReadLine()
             If InStr(1, strLine2, "Lcom/example/dialog/MainActivity") Then
-                strLine2 = strLine2.Replace("Lcom/example/dialog/MainActivity", ee)
+                strLine2 = strLine2.Replace("Lcom/example/dialog/MainActivity", className)
             End If
-            gg = gg & strLine2 & vbNewLine
+            listener2 = listener2 & strLine2 & vbNewLine
         Loop
         objStreamReader2.Close()
 
@@ -277,7 +277,7 @@ Public Class Form1
         SaveFileDialog1.Filter = "Smali文件|*.smali"
         SaveFileDialog1.Title = "保存"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            System.IO.File.WriteAllText(SaveFileDialog1.FileName, gg)
+            System.IO.File.WriteAllText(SaveFileDialog1.FileName, listener2)
 
         End If
 
@@ -286,13 +286,13 @@ Public Class Form1
         Dim objStreamReader3 As New IO.StreamReader(aname3)
 
         Dim strLine3 As String
-        mm = ""
+        listener3 = ""
         Do While objStreamReader3.EndOfStream = False
             strLine3 = objStreamReader3.ReadLine()
             If InStr(1, strLine3, "Lcom/example/dialog/MainActivity") Then
-                strLine3 = strLine3.Replace("Lcom/example/dialog/MainActivity", ee)
+                strLine3 = strLine3.Replace("Lcom/example/dialog/MainActivity", className)
             End If
-            mm = mm & strLine3 & vbNewLine
+            listener3 = listener3 & strLine3 & vbNewLine
         Loop
         objStreamReader3.Close()
 
@@ -302,7 +302,7 @@ Public Class Form1
         SaveFileDialog1.Filter = "Smali文件|*.smali"
         SaveFileDialog1.Title = "保存"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            System.IO.File.WriteAllText(SaveFileDialog1.FileName, mm)
+            System.IO.File.WriteAllText(SaveFileDialog1.FileName, listener3)
         End If
 
     End Sub
