@@ -234,13 +234,11 @@ Public Class Form1
         Loop
         objStreamReader1.Close()
 
-        Dim pp As String
         Dim wei, name1 As String
-        pp = nname
         ' name1 is the file name without its extension, so "MainActivity.smali" gives
         ' "MainActivity". With no ".", wei is 0 and Mid throws.
-        wei = InStrRev(pp, ".")
-        name1 = Mid(pp, 1, pp.Length - Mid(pp, wei).Length)
+        wei = InStrRev(nname, ".")
+        name1 = Mid(nname, 1, nname.Length - Mid(nname, wei).Length)
 
         SaveFileDialog1.InitialDirectory = lujing
         Label3.Text = TextBox1.Text
