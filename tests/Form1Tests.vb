@@ -1,11 +1,11 @@
 ' Drives Form1 through its own buttons, as a user does. Each box or save dialog that opens on
 ' the way is noted and answered with its default button.
-Public Class JobTests
+Public Class Form1Tests
     Implements IDisposable
 
     Private Const Bundle As String = "    invoke-super {p0, p1}, Landroid/app/Activity;->onCreate(Landroid/os/Bundle;)V"
     Private Const NoArgs As String = "    invoke-super {p0}, Landroid/app/Activity;->onCreate()V"
-    Private Const Call_ As String = "    invoke-direct {p0}, Lcom/a/Main;->dialog()V"
+    Private Const DialogCall As String = "    invoke-direct {p0}, Lcom/a/Main;->dialog()V"
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Private ReadOnly main As String = Path.Combine(dir, "MainActivity.smali")
     Private ReadOnly boxes As New List(Of String)
@@ -143,9 +143,9 @@ Public Class JobTests
         Write(Bundle, NoArgs)
         File.WriteAllText(main, File.ReadAllText(main).Replace(".class public ", ".class public final "))
         Dim f = Inserted()
-        Assert.Equal(File.ReadAllText(main).Replace(vbLf, vbNewLine).Replace(Bundle, Bundle & vbNewLine & vbNewLine & Call_).
-            Replace(NoArgs, NoArgs & vbNewLine & vbNewLine & Call_), f.TextBox2.Text)
-        Assert.Equal({NoArgs, "替换后", Call_}, f.RichTextBox1.Lines)
+        Assert.Equal(File.ReadAllText(main).Replace(vbLf, vbNewLine).Replace(Bundle, Bundle & vbNewLine & vbNewLine & DialogCall).
+            Replace(NoArgs, NoArgs & vbNewLine & vbNewLine & DialogCall), f.TextBox2.Text)
+        Assert.Equal({NoArgs, "替换后", DialogCall}, f.RichTextBox1.Lines)
         Assert.True(f.Button2.Enabled)
     End Sub
 
